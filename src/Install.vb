@@ -8,7 +8,7 @@ Imports WinInstaller.ProductUpdate
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Diagnostics
 
-Public Class Install
+Partial Public Class Install
 
     Private _InstallLicense As InstallLicense
     Private _InstallApplication As InstallApplication
@@ -218,6 +218,13 @@ Public Class Install
                 udtUninstallInformation = udtRegistryManager.getUninstallInformation("ems Product 6", False)
                 If Not String.IsNullOrEmpty(udtUninstallInformation.DisplayName) Then
                     _InstallApplication.chkEMSClient.Checked = True
+                End If
+
+                udtUninstallInformation = udtRegistryManager.getUninstallInformation("ems Product 5", False)
+                If Not String.IsNullOrEmpty(udtUninstallInformation.DisplayName) Then
+                    _InstallApplication.chkEMSPos.Checked = True
+                Else
+                    _InstallApplication.chkEMSPos.Checked = False
                 End If
 
                 udtUninstallInformation = udtRegistryManager.getUninstallInformation("ems Product 7", False)
@@ -508,6 +515,27 @@ Public Class Install
                 udtFTPDownloadConfigList.Add(udtFTPDownloadConfig)
             End If
 
+            ' Version EMS POS
+            If _InstallApplication.chkEMSPos.Checked Then
+                Dim udtFTPDownloadConfig As New FTPDownloadConfig
+
+                udtFTPDownloadConfig.intProductID = 5
+                udtFTPDownloadConfig.strDestinationPath = _InstallApplication.txtInstallPathApp.Text & "\ems Pos"
+
+                If _InstallApplication.chkCreateDesktopShortcut.Checked Then
+                    udtFTPDownloadConfig.strDesktopLinkExePath = _InstallApplication.txtInstallPathApp.Text & "\ems Pos\EMSPos.exe"
+                End If
+
+                If _InstallApplication.chkCreateStartmenuShortcut.Checked Then
+                    udtFTPDownloadConfig.strStartMenueLinkExePath = _InstallApplication.txtInstallPathApp.Text & "\ems Pos\EMSPos.exe"
+                End If
+
+                udtFTPDownloadConfig.strUninstallExePath = _InstallApplication.txtInstallPathApp.Text & "\ems Pos\EMSPos.exe /uninstall"
+                udtFTPDownloadConfig.strStartupPath = _InstallApplication.txtInstallPathApp.Text & "\ems Pos\EMSPos.exe"
+
+                udtFTPDownloadConfigList.Add(udtFTPDownloadConfig)
+            End If
+
             ' Version EMS Server Tools
             If _InstallApplication.chkEMSServerTool.Checked Or _InstallApplication.chkEMSServerToolService.Checked Then
                 Dim udtFTPDownloadConfig As New FTPDownloadConfig
@@ -553,6 +581,16 @@ Public Class Install
                 udtFTPDownloadConfigList.Add(udtFTPDownloadConfig)
             End If
 
+            ' Version emsMobile
+            If _InstallServer.chkEMSMobile.Checked Then
+                Dim udtFTPDownloadConfig As New FTPDownloadConfig
+
+                udtFTPDownloadConfig.intProductID = 3
+                udtFTPDownloadConfig.strDestinationPath = _InstallServer.txtInstallPathWeb.Text & "\emsMobile"
+
+                udtFTPDownloadConfigList.Add(udtFTPDownloadConfig)
+            End If
+
             ' Version emsConnect
             If _InstallServer.chkEMSConnect.Checked Then
                 Dim udtFTPDownloadConfig As New FTPDownloadConfig
@@ -569,6 +607,34 @@ Public Class Install
 
                 udtFTPDownloadConfig.intProductID = 4
                 udtFTPDownloadConfig.strDestinationPath = _InstallServer.txtInstallPathWeb.Text + "\emsPrint"
+
+                udtFTPDownloadConfigList.Add(udtFTPDownloadConfig)
+            End If
+
+            ' Version POS for .NET
+            If _InstallApplication.chkPos4Net.Checked Then
+                Dim udtFTPDownloadConfig As New FTPDownloadConfig
+
+                udtFTPDownloadConfig.intProductID = 15
+                udtFTPDownloadConfig.strDestinationPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\ems\Pos for net"
+                udtFTPDownloadConfig.strStartupPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\ems\Pos for net\PosForDotNet-1.14.1.msi"
+
+                udtFTPDownloadConfigList.Add(udtFTPDownloadConfig)
+            End If
+
+            ' Version SQL Server Express
+            If _InstallServer.chkSQLServer2014Exp.Checked Then
+                Dim udtFTPDownloadConfig As New FTPDownloadConfig
+
+                If IntPtr.Size = 8 Then
+                    udtFTPDownloadConfig.intProductID = 17
+                    udtFTPDownloadConfig.strDestinationPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\ems\SQL Server"
+                    udtFTPDownloadConfig.strStartupPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\ems\SQL Server\SQLEXPR_x64_ENU.exe"
+                Else
+                    udtFTPDownloadConfig.intProductID = 16
+                    udtFTPDownloadConfig.strDestinationPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\ems\SQL Server"
+                    udtFTPDownloadConfig.strStartupPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\ems\SQL Server\SQLEXPR_x86_ENU.exe"
+                End If
 
                 udtFTPDownloadConfigList.Add(udtFTPDownloadConfig)
             End If
@@ -801,7 +867,7 @@ Public Class Install
     End Function
 
     Private Function IsPathInsideFolder(strFolderPath As String, strFilePath As String) As Boolean
-        Dim strFullFolderPath As String = System.IO.Path.GetFullPath(strFolderPath).TrimEnd("\"c) & "\"
+        Dim strFullFolderPath As String = System.IO.Path.GetFullPath(strFolderPath).TrimEnd(System.IO.Path.DirectorySeparatorChar) & System.IO.Path.DirectorySeparatorChar
         Dim strFullFilePath As String = System.IO.Path.GetFullPath(strFilePath)
 
         Return strFullFilePath.StartsWith(strFullFolderPath, StringComparison.OrdinalIgnoreCase)

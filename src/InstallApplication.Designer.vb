@@ -38,6 +38,8 @@ Partial Class InstallApplication
         Me.chkEMSClient = New System.Windows.Forms.CheckBox()
         Me.lblTitle = New System.Windows.Forms.Label()
         Me.lblInstallPathApp = New System.Windows.Forms.Label()
+        Me.chkPos4Net = New System.Windows.Forms.CheckBox()
+        Me.chkEMSPos = New System.Windows.Forms.CheckBox()
         Me.pnlInfoAdminRights.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlWarningInstallPath.SuspendLayout()
@@ -49,7 +51,7 @@ Partial Class InstallApplication
         Me.chkCreateDesktopShortcut.AutoSize = True
         Me.chkCreateDesktopShortcut.Checked = True
         Me.chkCreateDesktopShortcut.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.chkCreateDesktopShortcut.Location = New System.Drawing.Point(27, 267)
+        Me.chkCreateDesktopShortcut.Location = New System.Drawing.Point(31, 298)
         Me.chkCreateDesktopShortcut.Name = "chkCreateDesktopShortcut"
         Me.chkCreateDesktopShortcut.Size = New System.Drawing.Size(211, 17)
         Me.chkCreateDesktopShortcut.TabIndex = 47
@@ -61,7 +63,7 @@ Partial Class InstallApplication
         Me.chkCreateStartmenuShortcut.AutoSize = True
         Me.chkCreateStartmenuShortcut.Checked = True
         Me.chkCreateStartmenuShortcut.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.chkCreateStartmenuShortcut.Location = New System.Drawing.Point(27, 250)
+        Me.chkCreateStartmenuShortcut.Location = New System.Drawing.Point(31, 281)
         Me.chkCreateStartmenuShortcut.Name = "chkCreateStartmenuShortcut"
         Me.chkCreateStartmenuShortcut.Size = New System.Drawing.Size(171, 17)
         Me.chkCreateStartmenuShortcut.TabIndex = 46
@@ -102,7 +104,7 @@ Partial Class InstallApplication
         '
         Me.pnlWarningInstallPath.Controls.Add(Me.lblWarningInstallPath)
         Me.pnlWarningInstallPath.Controls.Add(Me.imgWarningInstallPath)
-        Me.pnlWarningInstallPath.Location = New System.Drawing.Point(10, 290)
+        Me.pnlWarningInstallPath.Location = New System.Drawing.Point(14, 321)
         Me.pnlWarningInstallPath.Name = "pnlWarningInstallPath"
         Me.pnlWarningInstallPath.Size = New System.Drawing.Size(542, 35)
         Me.pnlWarningInstallPath.TabIndex = 44
@@ -130,7 +132,7 @@ Partial Class InstallApplication
         '
         'cmdInstallPathAppPick
         '
-        Me.cmdInstallPathAppPick.Location = New System.Drawing.Point(558, 222)
+        Me.cmdInstallPathAppPick.Location = New System.Drawing.Point(562, 253)
         Me.cmdInstallPathAppPick.Name = "cmdInstallPathAppPick"
         Me.cmdInstallPathAppPick.Size = New System.Drawing.Size(25, 23)
         Me.cmdInstallPathAppPick.TabIndex = 43
@@ -140,7 +142,7 @@ Partial Class InstallApplication
         'chkCrystalReports
         '
         Me.chkCrystalReports.AutoSize = True
-        Me.chkCrystalReports.Location = New System.Drawing.Point(27, 158)
+        Me.chkCrystalReports.Location = New System.Drawing.Point(31, 189)
         Me.chkCrystalReports.Name = "chkCrystalReports"
         Me.chkCrystalReports.Size = New System.Drawing.Size(287, 17)
         Me.chkCrystalReports.TabIndex = 41
@@ -150,7 +152,7 @@ Partial Class InstallApplication
         'chkEMSServerToolService
         '
         Me.chkEMSServerToolService.AutoSize = True
-        Me.chkEMSServerToolService.Location = New System.Drawing.Point(27, 138)
+        Me.chkEMSServerToolService.Location = New System.Drawing.Point(31, 169)
         Me.chkEMSServerToolService.Name = "chkEMSServerToolService"
         Me.chkEMSServerToolService.Size = New System.Drawing.Size(155, 17)
         Me.chkEMSServerToolService.TabIndex = 40
@@ -161,7 +163,7 @@ Partial Class InstallApplication
         '
         Me.chkEMSServerTool.AutoSize = True
         Me.chkEMSServerTool.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkEMSServerTool.Location = New System.Drawing.Point(13, 118)
+        Me.chkEMSServerTool.Location = New System.Drawing.Point(17, 149)
         Me.chkEMSServerTool.Name = "chkEMSServerTool"
         Me.chkEMSServerTool.Size = New System.Drawing.Size(115, 19)
         Me.chkEMSServerTool.TabIndex = 39
@@ -170,7 +172,7 @@ Partial Class InstallApplication
         '
         'txtInstallPathApp
         '
-        Me.txtInstallPathApp.Location = New System.Drawing.Point(10, 224)
+        Me.txtInstallPathApp.Location = New System.Drawing.Point(14, 255)
         Me.txtInstallPathApp.Name = "txtInstallPathApp"
         Me.txtInstallPathApp.Size = New System.Drawing.Size(542, 20)
         Me.txtInstallPathApp.TabIndex = 36
@@ -179,7 +181,7 @@ Partial Class InstallApplication
         '
         Me.chkEMSClient.AutoSize = True
         Me.chkEMSClient.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkEMSClient.Location = New System.Drawing.Point(13, 68)
+        Me.chkEMSClient.Location = New System.Drawing.Point(17, 51)
         Me.chkEMSClient.Name = "chkEMSClient"
         Me.chkEMSClient.Size = New System.Drawing.Size(378, 19)
         Me.chkEMSClient.TabIndex = 35
@@ -199,11 +201,31 @@ Partial Class InstallApplication
         'lblInstallPathApp
         '
         Me.lblInstallPathApp.AutoSize = True
-        Me.lblInstallPathApp.Location = New System.Drawing.Point(6, 208)
+        Me.lblInstallPathApp.Location = New System.Drawing.Point(10, 239)
         Me.lblInstallPathApp.Name = "lblInstallPathApp"
         Me.lblInstallPathApp.Size = New System.Drawing.Size(127, 13)
         Me.lblInstallPathApp.TabIndex = 49
         Me.lblInstallPathApp.Text = "Installationspfad (Ordner):"
+        '
+        'chkPos4Net
+        '
+        Me.chkPos4Net.AutoSize = True
+        Me.chkPos4Net.Location = New System.Drawing.Point(31, 110)
+        Me.chkPos4Net.Name = "chkPos4Net"
+        Me.chkPos4Net.Size = New System.Drawing.Size(149, 17)
+        Me.chkPos4Net.TabIndex = 38
+        Me.chkPos4Net.Text = "Microsoft pos for .net 1.14"
+        Me.chkPos4Net.UseVisualStyleBackColor = True
+        '
+        'chkEMSPos
+        '
+        Me.chkEMSPos.AutoSize = True
+        Me.chkEMSPos.Location = New System.Drawing.Point(17, 89)
+        Me.chkEMSPos.Name = "chkEMSPos"
+        Me.chkEMSPos.Size = New System.Drawing.Size(189, 17)
+        Me.chkEMSPos.TabIndex = 37
+        Me.chkEMSPos.Text = "ems Pos - Windows Kassensystem"
+        Me.chkEMSPos.UseVisualStyleBackColor = True
         '
         'InstallApplication
         '
@@ -220,6 +242,8 @@ Partial Class InstallApplication
         Me.Controls.Add(Me.chkCrystalReports)
         Me.Controls.Add(Me.chkEMSServerToolService)
         Me.Controls.Add(Me.chkEMSServerTool)
+        Me.Controls.Add(Me.chkPos4Net)
+        Me.Controls.Add(Me.chkEMSPos)
         Me.Controls.Add(Me.txtInstallPathApp)
         Me.Controls.Add(Me.chkEMSClient)
         Me.Name = "InstallApplication"
@@ -250,5 +274,7 @@ Partial Class InstallApplication
     Friend WithEvents chkEMSClient As System.Windows.Forms.CheckBox
     Friend WithEvents lblTitle As System.Windows.Forms.Label
     Friend WithEvents lblInstallPathApp As System.Windows.Forms.Label
+    Friend WithEvents chkPos4Net As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEMSPos As System.Windows.Forms.CheckBox
 
 End Class

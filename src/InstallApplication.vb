@@ -14,6 +14,7 @@ Public Class InstallApplication
             Dim myPrincipal As WindowsPrincipal = New WindowsPrincipal(myIdentity)
             _ApplicationHasAdminRights = myPrincipal.IsInRole(WindowsBuiltInRole.Administrator)
 
+            chkPos4Net.Enabled = _ApplicationHasAdminRights
             chkEMSServerToolService.Enabled = _ApplicationHasAdminRights
             chkCrystalReports.Enabled = _ApplicationHasAdminRights
             pnlInfoAdminRights.Visible = Not _ApplicationHasAdminRights
@@ -37,7 +38,7 @@ Public Class InstallApplication
         pnlWarningInstallPath.Visible = False
 
         Try
-            If chkEMSServerTool.Checked Or chkEMSClient.Checked Then
+            If chkEMSServerTool.Checked Or chkEMSPos.Checked Or chkEMSClient.Checked Then
                 'Try to ensure that all users can create and write sub-folders
 
                 Dim dir As New DirectoryInfo(txtInstallPathApp.Text)

@@ -1,6 +1,6 @@
 Imports WinInstaller.ProductUpdate
 
-Public Class InstallLicense
+Partial Public Class InstallLicense
 
     Dim WithEvents _ProductUpdateManager As ProductUpdateManager
     Private _LicenseCodeList As New List(Of LicenseKey_v001)
@@ -23,54 +23,6 @@ Public Class InstallLicense
         End Try
 
     End Sub
-
-    Public Enum enuLisenceKeyStatus
-        NotValid = 0
-        ValidCloud = 1
-        ValidOnPremise = 2
-    End Enum
-
-    Public Function CheckLisenceKey() As enuLisenceKeyStatus
-        ' Hide the warning first so a failure from an earlier check does not stay visible after a
-        ' valid result.
-        pnlWarningLicenseKey.Visible = False
-
-        Dim udtLicense As LicenseKey_v001 = _LicenseCodeList.Find(Function(x) x.CustomerLicenseCode = txtLicenskey.Text)
-
-        'Wenn die Lizenz als OnPremise oder Cloud Valid in der Liste erkannt wird die entsprechenden Werte Return.
-        If udtLicense IsNot Nothing Then
-            If udtLicense.CustomerLicenseOnPremise = True Then
-                Return enuLisenceKeyStatus.ValidOnPremise
-            Else
-                Return enuLisenceKeyStatus.ValidCloud
-            End If
-       Else ' Die Lizenz wurde noch nicht als Valid erkannt also online überprüfen
-            If _ProductUpdateManager Is Nothing Then
-                _ProductUpdateManager = New ProductUpdateManager
-            End If
-
-            udtLicense = _ProductUpdateManager.CheckLicenseKeyByHardwareCode_v001(txtLicenskey.Text) 'Return wird als Object geliefert LicenseKey_v001
-
-            ' A returned object with an empty CustomerLicenseCode counts as not valid.
-            If udtLicense IsNot Nothing AndAlso String.IsNullOrEmpty(udtLicense.CustomerLicenseCode) = False Then
-                ' Caching the online result lets a later check of the same text match the list
-                ' without going online again.
-                _LicenseCodeList.Add(udtLicense)
-                'Sind wir auf einem ems Installer in einer ad-hoc Cloud
-                If udtLicense.CustomerLicenseOnPremise = True Then
-                    Return enuLisenceKeyStatus.ValidOnPremise
-                Else
-                    Return enuLisenceKeyStatus.ValidCloud
-                End If
-            Else
-                pnlWarningLicenseKey.Visible = True
-
-                Return enuLisenceKeyStatus.NotValid
-            End If
-
-        End If
-
-    End Function
 
     Private Sub cboLicenskeyList_SelectedValueChanged(sender As System.Object, e As System.EventArgs) Handles cboLicenskeyList.SelectedValueChanged
         Try

@@ -31,6 +31,9 @@ Partial Class InstallLicense
         Me.lblWarningHardwareNotFound = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.txtSystemCode = New System.Windows.Forms.MaskedTextBox()
+        Me.cboLicenskeyList = New System.Windows.Forms.ComboBox()
+        Me.txtLicenskey = New System.Windows.Forms.TextBox()
+        Me.cmdGetHardwareCode = New System.Windows.Forms.Button()
         Me.pnlWarningLicenseKey.SuspendLayout()
         CType(Me.imgWarningLicenseKey, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlWarningHardwareNotFound.SuspendLayout()
@@ -129,12 +132,43 @@ Partial Class InstallLicense
         Me.txtSystemCode.TabIndex = 37
         Me.txtSystemCode.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
+        'cboLicenskeyList
+        '
+        Me.cboLicenskeyList.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboLicenskeyList.DropDownWidth = 200
+        Me.cboLicenskeyList.FormattingEnabled = True
+        Me.cboLicenskeyList.Location = New System.Drawing.Point(13, 307)
+        Me.cboLicenskeyList.Name = "cboLicenskeyList"
+        Me.cboLicenskeyList.Size = New System.Drawing.Size(548, 21)
+        Me.cboLicenskeyList.TabIndex = 32
+        '
+        'txtLicenskey
+        '
+        Me.txtLicenskey.Font = New System.Drawing.Font("Courier New", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtLicenskey.Location = New System.Drawing.Point(13, 331)
+        Me.txtLicenskey.Multiline = True
+        Me.txtLicenskey.Name = "txtLicenskey"
+        Me.txtLicenskey.Size = New System.Drawing.Size(573, 62)
+        Me.txtLicenskey.TabIndex = 35
+        '
+        'cmdGetHardwareCode
+        '
+        Me.cmdGetHardwareCode.Location = New System.Drawing.Point(565, 307)
+        Me.cmdGetHardwareCode.Name = "cmdGetHardwareCode"
+        Me.cmdGetHardwareCode.Size = New System.Drawing.Size(21, 21)
+        Me.cmdGetHardwareCode.TabIndex = 37
+        Me.cmdGetHardwareCode.Text = "?"
+        Me.cmdGetHardwareCode.UseVisualStyleBackColor = True
+        '
         'InstallLicense
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.Controls.Add(Me.txtSystemCode)
+        Me.Controls.Add(Me.cboLicenskeyList)
+        Me.Controls.Add(Me.txtLicenskey)
+        Me.Controls.Add(Me.cmdGetHardwareCode)
         Me.Controls.Add(Me.pnlWarningHardwareNotFound)
         Me.Controls.Add(Me.lblTitle)
         Me.Controls.Add(Me.pnlWarningLicenseKey)
@@ -160,5 +194,8 @@ Partial Class InstallLicense
     Friend WithEvents lblWarningHardwareNotFound As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents txtSystemCode As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents cboLicenskeyList As System.Windows.Forms.ComboBox
+    Friend WithEvents txtLicenskey As System.Windows.Forms.TextBox
+    Friend WithEvents cmdGetHardwareCode As System.Windows.Forms.Button
 
 End Class

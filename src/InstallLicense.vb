@@ -4,9 +4,7 @@ Imports System.Configuration.Install
 Imports System.Windows.Forms
 Imports WinInstaller.ProductUpdate
 
-Public Class InstallLicense
-
-    Private _ProductUpdateManager As ProductUpdateManager
+Partial Public Class InstallLicense
 
     Public Enum enuLisenceKeyStatus
         NotValid

@@ -6,6 +6,12 @@ Imports WinInstaller.ProductUpdate
 
 Public Module InstallProduct
 
+    ' Where the newer installer lies: set by CheckProductUpdate (sUpdateURL), handed on by
+    ' CheckUpdate and CheckUpdateHost (sURL, sUpdateFile).
+    Public sURL As String = ""
+    Public sUpdateFile As String = ""
+    Public sUpdateURL As String = ""
+
     ''' <summary>
     ''' Returns True only when the service answers OK and its version differs from sCurrentVersion.
     ''' Only then are sURL and sUpdateFile set; otherwise they keep their previous values.
@@ -95,8 +101,27 @@ Public Module InstallProduct
 
     End Function
 
+    ''' <summary>
+    ''' Reads this machine's identity for the update service. The hardware codes are the
+    ''' physical addresses of the first two network adapters that have one.
+    ''' </summary>
+    Public Sub GetComputerInformation(ByRef sHardwareCode As String, ByRef sHardwareOptionalCode As String, ByRef sHardwareName As String, ByRef sHardwareWorkgroup As String, ByRef sHardware64bit As String, ByRef sActionTab As String, ByRef sHardwareCPU As String, ByRef sHardwareUsage As String, ByRef sHardwareCountCPU As String)
+        Dim sAddresses As New List(Of String)
 
+        For Each udtAdapter As System.Net.NetworkInformation.NetworkInterface In System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()
+            Dim sAddress As String = udtAdapter.GetPhysicalAddress().ToString()
+            If sAddress.Trim("0"c) <> "" Then sAddresses.Add(sAddress)
+        Next
 
-
+        sHardwareCode = If(sAddresses.Count > 0, sAddresses(0), "")
+        sHardwareOptionalCode = If(sAddresses.Count > 1, sAddresses(1), "")
+        sHardwareName = Environment.MachineName
+        sHardwareWorkgroup = Environment.UserDomainName
+        sHardware64bit = Environment.Is64BitOperatingSystem.ToString()
+        sActionTab = Environment.OSVersion.VersionString
+        sHardwareCPU = If(Environment.GetEnvironmentVariable("PROCESSOR_IDENTIFIER"), "")
+        sHardwareUsage = (Environment.WorkingSet \ 1024).ToString()
+        sHardwareCountCPU = Environment.ProcessorCount.ToString()
+    End Sub
 
 End Module

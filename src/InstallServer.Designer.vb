@@ -44,6 +44,8 @@ Partial Class InstallServer
         Me.imgWarningInstallPath = New System.Windows.Forms.PictureBox()
         Me.lblInstallSQLServer = New System.Windows.Forms.Label()
         Me.txtInstallSQLServer = New System.Windows.Forms.TextBox()
+        Me.chkSQLServer2014Exp = New System.Windows.Forms.CheckBox()
+        Me.chkEMSMobile = New System.Windows.Forms.CheckBox()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlInfoAdminRights.SuspendLayout()
         Me.pnlInstallServerOptions.SuspendLayout()
@@ -67,7 +69,7 @@ Partial Class InstallServer
         '
         Me.chkEMSDatabase.AutoSize = True
         Me.chkEMSDatabase.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkEMSDatabase.Location = New System.Drawing.Point(15, 23)
+        Me.chkEMSDatabase.Location = New System.Drawing.Point(15, 43)
         Me.chkEMSDatabase.Name = "chkEMSDatabase"
         Me.chkEMSDatabase.Size = New System.Drawing.Size(277, 19)
         Me.chkEMSDatabase.TabIndex = 50
@@ -78,7 +80,7 @@ Partial Class InstallServer
         '
         Me.chkEMSWeb.AutoSize = True
         Me.chkEMSWeb.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkEMSWeb.Location = New System.Drawing.Point(18, 146)
+        Me.chkEMSWeb.Location = New System.Drawing.Point(16, 141)
         Me.chkEMSWeb.Name = "chkEMSWeb"
         Me.chkEMSWeb.Size = New System.Drawing.Size(255, 19)
         Me.chkEMSWeb.TabIndex = 52
@@ -89,7 +91,7 @@ Partial Class InstallServer
         '
         Me.chkEMSConnect.AutoSize = True
         Me.chkEMSConnect.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkEMSConnect.Location = New System.Drawing.Point(18, 170)
+        Me.chkEMSConnect.Location = New System.Drawing.Point(16, 179)
         Me.chkEMSConnect.Name = "chkEMSConnect"
         Me.chkEMSConnect.Size = New System.Drawing.Size(303, 19)
         Me.chkEMSConnect.TabIndex = 53
@@ -100,7 +102,7 @@ Partial Class InstallServer
         '
         Me.chkEMSPrint.AutoSize = True
         Me.chkEMSPrint.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chkEMSPrint.Location = New System.Drawing.Point(18, 194)
+        Me.chkEMSPrint.Location = New System.Drawing.Point(16, 198)
         Me.chkEMSPrint.Name = "chkEMSPrint"
         Me.chkEMSPrint.Size = New System.Drawing.Size(241, 19)
         Me.chkEMSPrint.TabIndex = 55
@@ -194,8 +196,10 @@ Partial Class InstallServer
         Me.pnlInstallServerOptions.Controls.Add(Me.chkSpecialFonts)
         Me.pnlInstallServerOptions.Controls.Add(Me.chkCrystalReports)
         Me.pnlInstallServerOptions.Controls.Add(Me.chkEMSPrint)
+        Me.pnlInstallServerOptions.Controls.Add(Me.chkEMSMobile)
         Me.pnlInstallServerOptions.Controls.Add(Me.chkEMSConnect)
         Me.pnlInstallServerOptions.Controls.Add(Me.chkEMSWeb)
+        Me.pnlInstallServerOptions.Controls.Add(Me.chkSQLServer2014Exp)
         Me.pnlInstallServerOptions.Controls.Add(Me.chkEMSDatabase)
         Me.pnlInstallServerOptions.Location = New System.Drawing.Point(1, 37)
         Me.pnlInstallServerOptions.Name = "pnlInstallServerOptions"
@@ -235,7 +239,7 @@ Partial Class InstallServer
         '
         Me.pnlWarningInstallSQLServer.Controls.Add(Me.lblWarningInstallSQLServer)
         Me.pnlWarningInstallSQLServer.Controls.Add(Me.imgWarningInstallPath)
-        Me.pnlWarningInstallSQLServer.Location = New System.Drawing.Point(19, 80)
+        Me.pnlWarningInstallSQLServer.Location = New System.Drawing.Point(19, 100)
         Me.pnlWarningInstallSQLServer.Name = "pnlWarningInstallSQLServer"
         Me.pnlWarningInstallSQLServer.Size = New System.Drawing.Size(542, 38)
         Me.pnlWarningInstallSQLServer.TabIndex = 64
@@ -262,7 +266,7 @@ Partial Class InstallServer
         'lblInstallSQLServer
         '
         Me.lblInstallSQLServer.AutoSize = True
-        Me.lblInstallSQLServer.Location = New System.Drawing.Point(11, 43)
+        Me.lblInstallSQLServer.Location = New System.Drawing.Point(11, 63)
         Me.lblInstallSQLServer.Name = "lblInstallSQLServer"
         Me.lblInstallSQLServer.Size = New System.Drawing.Size(127, 13)
         Me.lblInstallSQLServer.TabIndex = 63
@@ -270,10 +274,30 @@ Partial Class InstallServer
         '
         'txtInstallSQLServer
         '
-        Me.txtInstallSQLServer.Location = New System.Drawing.Point(15, 59)
+        Me.txtInstallSQLServer.Location = New System.Drawing.Point(15, 79)
         Me.txtInstallSQLServer.Name = "txtInstallSQLServer"
         Me.txtInstallSQLServer.Size = New System.Drawing.Size(542, 20)
         Me.txtInstallSQLServer.TabIndex = 61
+        '
+        'chkSQLServer2014Exp
+        '
+        Me.chkSQLServer2014Exp.AutoSize = True
+        Me.chkSQLServer2014Exp.Location = New System.Drawing.Point(15, 12)
+        Me.chkSQLServer2014Exp.Name = "chkSQLServer2014Exp"
+        Me.chkSQLServer2014Exp.Size = New System.Drawing.Size(194, 17)
+        Me.chkSQLServer2014Exp.TabIndex = 51
+        Me.chkSQLServer2014Exp.Text = "Microsoft SQL Server 2014 Express"
+        Me.chkSQLServer2014Exp.UseVisualStyleBackColor = True
+        '
+        'chkEMSMobile
+        '
+        Me.chkEMSMobile.AutoSize = True
+        Me.chkEMSMobile.Location = New System.Drawing.Point(16, 160)
+        Me.chkEMSMobile.Name = "chkEMSMobile"
+        Me.chkEMSMobile.Size = New System.Drawing.Size(276, 17)
+        Me.chkEMSMobile.TabIndex = 54
+        Me.chkEMSMobile.Text = "ems Mobile - ems Webseite für Mobile Anwendungen"
+        Me.chkEMSMobile.UseVisualStyleBackColor = True
         '
         'InstallServer
         '
@@ -321,4 +345,6 @@ Partial Class InstallServer
     Friend WithEvents pnlWarningInstallPathWeb As Panel
     Friend WithEvents lblWarningInstallPathWeb As Label
     Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents chkSQLServer2014Exp As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEMSMobile As System.Windows.Forms.CheckBox
 End Class

@@ -86,7 +86,7 @@ Public Sub New()
 
 
         Try
-            If chkEMSWeb.Checked Or chkEMSConnect.Checked Or chkEMSPrint.Checked Then
+            If chkEMSWeb.Checked Or chkEMSMobile.Checked Or chkEMSConnect.Checked Or chkEMSPrint.Checked Then
                 ' Creating the folder is the access test: any exception shows the path warning.
                 If Not System.IO.Directory.Exists(txtInstallPathWeb.Text) Then
                     System.IO.Directory.CreateDirectory(txtInstallPathWeb.Text)

@@ -41,6 +41,14 @@ Namespace ProductUpdate
         
         Private hardwareProductVersionIDField As Integer
         
+        Private returnField As String
+        
+        Private targetPathField As String
+        
+        Private targetFileField As String
+        
+        Private versionField As String
+        
         ''' <summary>
         ''' The property name is used as the XML element name and is matched case-sensitively, so
         ''' renaming it breaks the exchange with the service. Because a Boolean defaults to False, a
@@ -132,6 +140,42 @@ Namespace ProductUpdate
             End Get
             Set
                 Me.hardwareProductVersionIDField = value
+            End Set
+        End Property
+        
+        Public Property [Return]() As String
+            Get
+                Return Me.returnField
+            End Get
+            Set
+                Me.returnField = value
+            End Set
+        End Property
+        
+        Public Property TargetPath() As String
+            Get
+                Return Me.targetPathField
+            End Get
+            Set
+                Me.targetPathField = value
+            End Set
+        End Property
+        
+        Public Property TargetFile() As String
+            Get
+                Return Me.targetFileField
+            End Get
+            Set
+                Me.targetFileField = value
+            End Set
+        End Property
+        
+        Public Property Version() As String
+            Get
+                Return Me.versionField
+            End Get
+            Set
+                Me.versionField = value
             End Set
         End Property
     End Class
@@ -498,137 +542,6 @@ Namespace ProductUpdate
             End Get
             Set
                 Me.customerLicenseOnPremiseField = value
-            End Set
-        End Property
-    End Class
-    
-    ''' <summary>
-    ''' This is the result of CheckVersionAndGetInstaller_v001. Since the installer bytes come
-    ''' inline, one response can be as large as the installer plus a third for base64.
-    ''' </summary>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.3752.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://update.vendor.example/")>  _
-    Public Class VersionAndInstaller_v001
-        
-        Private errorHardwareNotFoundField As Boolean
-        
-        Private productVersionTextField As String
-        
-        Private hardwareProductVersionForceField As Boolean
-        
-        Private installerFileNameField As String
-        
-        Private installerContentField() As Byte
-        
-        ''' <summary>
-        ''' False both when the hardware was found and when the element is missing.
-        ''' </summary>
-        Public Property ErrorHardwareNotFound() As Boolean
-            Get
-                Return Me.errorHardwareNotFoundField
-            End Get
-            Set
-                Me.errorHardwareNotFoundField = value
-            End Set
-        End Property
-        
-        Public Property ProductVersionText() As String
-            Get
-                Return Me.productVersionTextField
-            End Get
-            Set
-                Me.productVersionTextField = value
-            End Set
-        End Property
-        
-        ''' <summary>
-        ''' Defaults to False when the element is absent.
-        ''' </summary>
-        Public Property HardwareProductVersionForce() As Boolean
-            Get
-                Return Me.hardwareProductVersionForceField
-            End Get
-            Set
-                Me.hardwareProductVersionForceField = value
-            End Set
-        End Property
-        
-        Public Property InstallerFileName() As String
-            Get
-                Return Me.installerFileNameField
-            End Get
-            Set
-                Me.installerFileNameField = value
-            End Set
-        End Property
-        
-        ''' <summary>
-        ''' InstallerContent travels as base64 text, four characters for every three bytes, and the
-        ''' whole installer is held in memory on both sides. For example, a 30,000,000 byte
-        ''' installer arrives as 40,000,000 characters and is decoded in one piece. If the element
-        ''' is absent, the property stays Nothing, so test for that before writing a file.
-        ''' </summary>
-        <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")>  _
-        Public Property InstallerContent() As Byte()
-            Get
-                Return Me.installerContentField
-            End Get
-            Set
-                Me.installerContentField = value
-            End Set
-        End Property
-    End Class
-    
-    ''' <summary>
-    ''' DownloadFile_v001 is the element type returned by both GetDownloadFileList_v001 and
-    ''' GetDownloadFileList_v002. FileName and SubFolder are Nothing when absent.
-    ''' </summary>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.3752.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://update.vendor.example/")>  _
-    Public Class DownloadFile_v001
-        
-        Private fileNameField As String
-        
-        Private subFolderField As String
-        
-        Private contentField() As Byte
-        
-        Public Property FileName() As String
-            Get
-                Return Me.fileNameField
-            End Get
-            Set
-                Me.fileNameField = value
-            End Set
-        End Property
-        
-        Public Property SubFolder() As String
-            Get
-                Return Me.subFolderField
-            End Get
-            Set
-                Me.subFolderField = value
-            End Set
-        End Property
-        
-        ''' <summary>
-        ''' Content uses the same base64Binary encoding as InstallerContent, so a 3,000 byte file
-        ''' arrives as 4,000 characters. Content is Nothing when the element is absent, which
-        ''' callers must handle apart from a zero-length file.
-        ''' </summary>
-        <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")>  _
-        Public Property Content() As Byte()
-            Get
-                Return Me.contentField
-            End Get
-            Set
-                Me.contentField = value
             End Set
         End Property
     End Class

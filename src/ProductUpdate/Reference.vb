@@ -480,4 +480,106 @@ Namespace ProductUpdate
         End Property
     End Class
 
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9037.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://update.vendor.example/")>  _
+    Public Class WebConnectionConfig_v001
+
+        Private systemURLField As String
+
+        Private onPremiseField As Boolean
+
+        Public Property SystemURL() As String
+            Get
+                Return Me.systemURLField
+            End Get
+            Set
+                Me.systemURLField = value
+            End Set
+        End Property
+
+        Public Property OnPremise() As Boolean
+            Get
+                Return Me.onPremiseField
+            End Get
+            Set
+                Me.onPremiseField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetWebConnectionConfigBySystemCode_v001CompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+        Private results() As Object
+
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+
+        Public ReadOnly Property Result() As WebConnectionConfig_v001
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),WebConnectionConfig_v001)
+            End Get
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub GetWebConnectionConfigBySystemCode_v001CompletedEventHandler(ByVal sender As Object, ByVal e As GetWebConnectionConfigBySystemCode_v001CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class CheckLicenseBySystemCodeAndHardwareCode_v001CompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+        Private results() As Object
+
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+
+        Public ReadOnly Property Result() As WebConnectionConfig_v001
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),WebConnectionConfig_v001)
+            End Get
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub CheckLicenseBySystemCodeAndHardwareCode_v001CompletedEventHandler(ByVal sender As Object, ByVal e As CheckLicenseBySystemCodeAndHardwareCode_v001CompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class CheckProductVersionList_v001CompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+        Private results() As Object
+
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+
+        Public ReadOnly Property Result() As ProductVersion_v001()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),ProductVersion_v001())
+            End Get
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub CheckProductVersionList_v001CompletedEventHandler(ByVal sender As Object, ByVal e As CheckProductVersionList_v001CompletedEventArgs)
+
 End Namespace
