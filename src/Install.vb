@@ -185,7 +185,9 @@ Partial Public Class Install
                 _FTPDownloadConfigList.Add(ftpDownloadConfig)
 
                 Dim ThreadObject As New System.Threading.Thread(AddressOf UnInstallThread)
-                ThreadObject.Start()
+                ' Started once Load is through: until then Mono runs the thread's Invoke calls on
+                ' the thread itself, beside this one.
+                Me.BeginInvoke(New MethodInvoker(AddressOf ThreadObject.Start))
             ElseIf ftpDownloadConfig.lngDownloadSize > 0 And Not String.IsNullOrEmpty(ftpDownloadConfig.strDestinationPath) Then
 
                 _DownloadControl.Visible = True
@@ -196,7 +198,9 @@ Partial Public Class Install
                 _FTPDownloadConfigList.Add(ftpDownloadConfig)
 
                 Dim ThreadObject As New System.Threading.Thread(AddressOf DownloadDataThread)
-                ThreadObject.Start()
+                ' Started once Load is through: until then Mono runs the thread's Invoke calls on
+                ' the thread itself, beside this one.
+                Me.BeginInvoke(New MethodInvoker(AddressOf ThreadObject.Start))
             Else
 
                 If ftpDownloadConfig.blnExitAfterDownload Then

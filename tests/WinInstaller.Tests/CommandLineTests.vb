@@ -72,13 +72,11 @@ Public Class CommandLineTests
 
         Dim udtProcess As Process = StartInstaller("/productid:8 /uninstall")
         Try
-            Assert.True(Pump(Function() Not Directory.Exists(strFolder)))
+            Assert.True(Pump(Function() Not Directory.Exists(strFolder) AndAlso Registered(8).DisplayName Is Nothing))
         Finally
             Finish(udtProcess)
             RemoveUninstallEntry(8)
         End Try
-
-        Assert.Null(Registered(8).DisplayName)
     End Sub
 
     <Fact>
