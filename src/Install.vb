@@ -71,7 +71,7 @@ Partial Public Class Install
 
         _DownloadControl = New DownloadControl
         pnlContent.Controls.Add(_DownloadControl)
-        _InstallServer.Visible = False
+        _DownloadControl.Visible = False
 
         cmdBack.Visible = False
         cmdNext.Visible = False
@@ -120,7 +120,7 @@ Partial Public Class Install
                     ftpDownloadConfig.blnExitAfterDownload = True
                 End If
 
-                If (InStr(strArguments(i), ":\") > 0 Or InStr(strArguments(i), ".exe") > 0) And (InStr(strArguments(i), "vshost.exe") <= 0 And InStr(strArguments(i).ToLower, System.IO.Path.GetFileName(System.Windows.Forms.Application.ExecutablePath).ToLower) <= 0) Then
+                If (InStr(strArguments(i), ":\") > 0 Or InStr(strArguments(i), ".exe") > 0) And (InStr(strArguments(i), "vshost.exe") <= 0 And InStr(strArguments(i).ToLower, "/installpath:") <= 0 And InStr(strArguments(i).ToLower, System.IO.Path.GetFileName(System.Windows.Forms.Application.ExecutablePath).ToLower) <= 0) Then
                     ftpDownloadConfig.strStartupPath = strArguments(i)
                     ftpDownloadConfig.blnExitAfterDownload = True
                 End If
@@ -773,6 +773,7 @@ Partial Public Class Install
                         udtRegistryManager = Nothing
 
                     Catch ex As Exception
+                        Me.Invoke(udtWriteStatusDelegate, "Fehler: " & ex.Message)
                     End Try
                 End If
 
@@ -833,10 +834,11 @@ Partial Public Class Install
 
                     Dim strDestinationFilePath As String = strDestinationPath + udtDownloadFile.SubFolder + "\" + udtDownloadFile.FileName
 
-                    Dim fs As New System.IO.FileStream(strDestinationFilePath, FileMode.Create)
-                    fs.Write(udtDownloadFile.Content, 0, udtDownloadFile.Content.Length)
-                    fs.Flush()
-                    fs.Close()
+                    Using fs As New System.IO.FileStream(strDestinationFilePath, FileMode.Create)
+                        fs.Write(udtDownloadFile.Content, 0, udtDownloadFile.Content.Length)
+                        fs.Flush()
+                        fs.Close()
+                    End Using
                 Next
 
                 If Not udtFileManager.DeleteAllOldFiles(strDestinationPath) Then

@@ -39,7 +39,7 @@ Public Class InstallApplication
 
         Try
             If chkEMSServerTool.Checked Or chkEMSPos.Checked Or chkEMSClient.Checked Then
-                'Try to ensure that all users can create and write sub-folders
+                'Try to ensure that all users can create sub-folders, and read and run what is installed
 
                 Dim dir As New DirectoryInfo(txtInstallPathApp.Text)
                 If Not dir.Exists Then
@@ -48,11 +48,11 @@ Public Class InstallApplication
 
                 Dim dirAcl As DirectorySecurity = dir.GetAccessControl()
 
-                ' Grant "Modify" to files below this folder for all users
-                dirAcl.AddAccessRule(New FileSystemAccessRule(New SecurityIdentifier(WellKnownSidType.BuiltinUsersSid, Nothing), FileSystemRights.Modify, InheritanceFlags.ObjectInherit, PropagationFlags.InheritOnly, AccessControlType.Allow))
+                ' Grant "ReadAndExecute" to files below this folder for all users
+                dirAcl.AddAccessRule(New FileSystemAccessRule(New SecurityIdentifier(WellKnownSidType.BuiltinUsersSid, Nothing), FileSystemRights.ReadAndExecute, InheritanceFlags.ObjectInherit, PropagationFlags.InheritOnly, AccessControlType.Allow))
 
-                ' Grant "Modify" to sub-folders for all users
-                dirAcl.AddAccessRule(New FileSystemAccessRule(New SecurityIdentifier(WellKnownSidType.BuiltinUsersSid, Nothing), FileSystemRights.Modify, InheritanceFlags.ContainerInherit, PropagationFlags.InheritOnly, AccessControlType.Allow))
+                ' Grant "ReadAndExecute" to sub-folders for all users
+                dirAcl.AddAccessRule(New FileSystemAccessRule(New SecurityIdentifier(WellKnownSidType.BuiltinUsersSid, Nothing), FileSystemRights.ReadAndExecute, InheritanceFlags.ContainerInherit, PropagationFlags.InheritOnly, AccessControlType.Allow))
 
                 ' Grant "Modify" to this folder for all users
                 dirAcl.AddAccessRule(New FileSystemAccessRule(New SecurityIdentifier(WellKnownSidType.BuiltinUsersSid, Nothing), FileSystemRights.Modify, InheritanceFlags.None, PropagationFlags.None, AccessControlType.Allow))
@@ -74,5 +74,6 @@ Public Class InstallApplication
         If (Not (String.IsNullOrEmpty(pickFolder.SelectedPath))) Then
             txtInstallPathApp.Text = pickFolder.SelectedPath
         End If
+        pickFolder.Dispose()
     End Sub
 End Class

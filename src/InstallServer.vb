@@ -46,22 +46,26 @@ Public Sub New()
                 connBuilder.IntegratedSecurity = True
                 ' Three seconds, so an unreachable server fails the check quickly.
                 connBuilder.ConnectTimeout = 3
-                Dim myConnection As SqlConnection = New SqlConnection(connBuilder.ConnectionString)
-                ' All three roles must report 1 for the check to pass.
-                Dim myCommand As SqlCommand = New SqlCommand("SELECT IS_MEMBER('db_owner'), IS_MEMBER('db_datareader'), IS_MEMBER('db_datawriter')", myConnection)
-                myConnection.Open()
+                Using myConnection As SqlConnection = New SqlConnection(connBuilder.ConnectionString)
+                    ' All three roles must report 1 for the check to pass.
+                    Dim myCommand As SqlCommand = New SqlCommand("SELECT IS_MEMBER('db_owner'), IS_MEMBER('db_datareader'), IS_MEMBER('db_datawriter')", myConnection)
+                    myConnection.Open()
 
-                Dim MyDataReader As SqlDataReader
-                MyDataReader = myCommand.ExecuteReader
+                    Dim MyDataReader As SqlDataReader
+                    MyDataReader = myCommand.ExecuteReader
 
-                Dim OkStatus As Boolean = False
-                If MyDataReader.HasRows Then
-                    MyDataReader.Read()
+                    Dim OkStatus As Boolean = False
+                    If MyDataReader.HasRows Then
+                        MyDataReader.Read()
 
-                    ' A NULL from IS_MEMBER counts as a failure. The check also keeps CBool from
-                    ' getting DBNull.
-                    If Not MyDataReader(0).Equals(DBNull.Value) And Not MyDataReader(1).Equals(DBNull.Value) And Not MyDataReader(2).Equals(DBNull.Value) Then
-                        If CBool(MyDataReader(0)) And CBool(MyDataReader(1)) And CBool(MyDataReader(2)) Then
+                        ' A NULL from IS_MEMBER counts as a failure. The check also keeps CBool from
+                        ' getting DBNull.
+                        If Not MyDataReader(0).Equals(DBNull.Value) And Not MyDataReader(1).Equals(DBNull.Value) And Not MyDataReader(2).Equals(DBNull.Value) Then
+                            If CBool(MyDataReader(0)) And CBool(MyDataReader(1)) And CBool(MyDataReader(2)) Then
+                            Else
+                                Me.pnlWarningInstallSQLServer.Visible = True
+                                ret = False
+                            End If
                         Else
                             Me.pnlWarningInstallSQLServer.Visible = True
                             ret = False
@@ -70,14 +74,11 @@ Public Sub New()
                         Me.pnlWarningInstallSQLServer.Visible = True
                         ret = False
                     End If
-                Else
-                    Me.pnlWarningInstallSQLServer.Visible = True
-                    ret = False
-                End If
 
 
-                MyDataReader.Close()
-                myConnection.Close()
+                    MyDataReader.Close()
+                    myConnection.Close()
+                End Using
             End If
         Catch ex As Exception
             Me.pnlWarningInstallSQLServer.Visible = True

@@ -42,6 +42,22 @@ Public Class CommandLineTests
     End Sub
 
     <Fact>
+    Public Sub ProductId_InstallPathWithADriveIsNoProgramToStartAndExitAfter()
+        _Service.AddProduct(3, "emsMobile", "3.0", "m.txt=m")
+
+        ' In single quotes: Mono splits the arguments as a shell does.
+        Dim udtProcess As Process = StartInstaller("/productid:3 '/installpath:C:\ems\emsMobile'")
+        Try
+            Assert.True(Pump(Function() _Service.Requests().Contains("GetDownloadFileList_v002 ProductVersionID=1003")))
+            ' Without /checkversion or a program to start, the window stays until the user closes it.
+            Assert.False(udtProcess.WaitForExit(5000))
+        Finally
+            Finish(udtProcess)
+            RemoveUninstallEntry(3)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ProductId_FileLeadingOutsideTheInstallPathStopsAndRollsBack()
         _Service.AddProduct(2, "emsWeb", "2.1", "a.txt=new")
         ' A file name with backslashes, as a service could send it, written by the shell as it is.
