@@ -111,5 +111,6 @@ Public Sub New()
         If Not String.IsNullOrEmpty(ofd.SelectedPath) Then
             Me.txtInstallPathWeb.Text = ofd.SelectedPath
         End If
+        ofd.Dispose()
     End Sub
 End Class
