@@ -523,9 +523,9 @@ Namespace ProductUpdate
         ''' <summary>
         ''' Takes an integer customer number and a URL instead of hardware codes.
         ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://update.vendor.example/GeiArjhdqvPcwUsLikOMC_s415", RequestNamespace:="http://update.vendor.example/", ResponseNamespace:="http://update.vendor.example/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://update.vendor.example/GetLicenseKeyByWebURL_v001", RequestNamespace:="http://update.vendor.example/", ResponseNamespace:="http://update.vendor.example/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function GetLicenseKeyByWebURL_v001(ByVal CustomerNumber As Integer, ByVal WebURL As String) As LicenseKey_v001
-            Dim results() As Object = Me.Invoke("GeiArjhdqvPcwUsLikOMC_s415", New Object() {CustomerNumber, WebURL})
+            Dim results() As Object = Me.Invoke("GetLicenseKeyByWebURL_v001", New Object() {CustomerNumber, WebURL})
             Return CType(results(0),LicenseKey_v001)
         End Function
         
@@ -537,7 +537,7 @@ Namespace ProductUpdate
             If (Me.GetLicenseKeyByWebURL_v001OperationCompleted Is Nothing) Then
                 Me.GetLicenseKeyByWebURL_v001OperationCompleted = AddressOf Me.OnGetLicenseKeyByWebURL_v001OperationCompleted
             End If
-            Me.InvokeAsync("GeiArjhdqvPcwUsLikOMC_s415", New Object() {CustomerNumber, WebURL}, Me.GetLicenseKeyByWebURL_v001OperationCompleted, userState)
+            Me.InvokeAsync("GetLicenseKeyByWebURL_v001", New Object() {CustomerNumber, WebURL}, Me.GetLicenseKeyByWebURL_v001OperationCompleted, userState)
         End Sub
         
         Private Sub OnGetLicenseKeyByWebURL_v001OperationCompleted(ByVal arg As Object)
