@@ -1,6 +1,3 @@
-Imports System.Globalization
-Imports System.Threading
-
 Partial Public Class Install
 
     Private Function GetPathInDestination(ByVal strDestinationPath As String, ByVal strRelativePath As String) As String

@@ -1,11 +1,7 @@
 Imports System.Threading
-Imports System.ComponentModel
 Imports System.Reflection
-Imports System.Xml.Serialization
 Imports System.IO
-Imports System.Text
 Imports WinInstaller.ProductUpdate
-Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Diagnostics
 
 Partial Public Class Install
@@ -80,7 +76,6 @@ Partial Public Class Install
 
         Dim strArguments = System.Environment.GetCommandLineArgs()
         Dim ftpDownloadConfig As New FTPDownloadConfig
-        ftpDownloadConfig = Nothing
 
         Dim UninstallMode As Boolean = False
         Dim CheckVersion As Boolean = False
@@ -711,7 +706,6 @@ Partial Public Class Install
     Private Sub UnInstallThread()
         Dim blnExit As Boolean = False
         Dim udtRegistryManager As New RegistryManager
-        Dim udtFileManager As New FileManager
 
         For Each udtFTPDownloadConfig In _FTPDownloadConfigList
             Dim udtUninstallInformation = udtRegistryManager.getUninstallInformation("ems Product " & udtFTPDownloadConfig.intProductID.ToString, True)
@@ -756,9 +750,7 @@ Partial Public Class Install
             Me.Invoke(udtWriteStatusDelegate, ftpDownloadConfig.strApplicationName & " " & ftpDownloadConfig.strApplicationVersion)
             Me.Invoke(udtWriteStatusDelegate, "-----------------------------------------------------------------------------")
 
-            Dim DownloadOK As Boolean = False
-
-            DownloadOK = DownloadDataHTTPS(ftpDownloadConfig.intProductVersionID, ftpDownloadConfig.lngDownloadSize, ftpDownloadConfig.strDestinationPath, ftpDownloadConfig.strStartupPath, ftpDownloadConfig.strStartupParameter, udtProductUpdateManager)
+            Dim DownloadOK As Boolean = DownloadDataHTTPS(ftpDownloadConfig.intProductVersionID, ftpDownloadConfig.lngDownloadSize, ftpDownloadConfig.strDestinationPath, ftpDownloadConfig.strStartupPath, ftpDownloadConfig.strStartupParameter, udtProductUpdateManager)
 
             If DownloadOK Then
                 If ftpDownloadConfig.intHardwareProductVersionID > 0 Then

@@ -77,11 +77,11 @@ Partial Public Class InstallLicense
             ' blank line, the computer name and the user name.
             Dim strHardwareCodes() As String = _ProductUpdateManager.GetHardwareCode.Split(";"c)
             For Each strCode As String In strHardwareCodes
-                strHardwareCode = strHardwareCode & strCode & Chr(13) & Chr(10)
+                strHardwareCode = strHardwareCode & strCode & vbCrLf
             Next strCode
 
-            strHardwareCode = strHardwareCode & Chr(13) & Chr(10)
-            strHardwareCode = strHardwareCode & My.Computer.Name & Chr(13) & Chr(10)
+            strHardwareCode = strHardwareCode & vbCrLf
+            strHardwareCode = strHardwareCode & My.Computer.Name & vbCrLf
             strHardwareCode = strHardwareCode & My.User.Name
             MessageBox.Show(strHardwareCode, "Hardware Identification", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception

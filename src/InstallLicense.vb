@@ -1,6 +1,5 @@
 Imports Microsoft.VisualBasic
 Imports System
-Imports System.Configuration.Install
 Imports System.Windows.Forms
 Imports WinInstaller.ProductUpdate
 

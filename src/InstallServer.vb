@@ -54,7 +54,6 @@ Public Sub New()
                     Dim MyDataReader As SqlDataReader
                     MyDataReader = myCommand.ExecuteReader
 
-                    Dim OkStatus As Boolean = False
                     If MyDataReader.HasRows Then
                         MyDataReader.Read()
 
