@@ -67,7 +67,7 @@ Public Class InstallApplication
         Return success
     End Function
 
-    Private Sub cmdInstallPathPick_Click(sender As System.Object, e As System.EventArgs) Handles cmdInstallPathAppPick.Click
+    Private Sub cmdInstallPathAppPick_Click(sender As System.Object, e As System.EventArgs) Handles cmdInstallPathAppPick.Click
 
         Dim pickFolder As New FolderBrowserDialog()
         pickFolder.ShowDialog()
