@@ -829,7 +829,6 @@ Partial Public Class Install
                     Using fs As New System.IO.FileStream(strDestinationFilePath, FileMode.Create)
                         fs.Write(udtDownloadFile.Content, 0, udtDownloadFile.Content.Length)
                         fs.Flush()
-                        fs.Close()
                     End Using
                 Next
 
